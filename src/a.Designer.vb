@@ -1,0 +1,56 @@
+Partial Class a
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuSaveAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuPrintSetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuPrintPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuPrintAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuViewDec As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuViewHex As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuViewBin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuViewOct As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuConv As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuHlp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuSTO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuRCL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuLoadSO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuSaveSO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuCLRSelected As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuCLRStoredOP As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuSTOAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuSTOSub As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuSTOMul As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuSTODiv As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuHelpTopics As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButtonOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonPrint As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButtonDec As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonHex As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonBin As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonOct As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButtonConv As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents MenuSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PictureBoxYellow As System.Windows.Forms.PictureBox
+    Friend WithEvents CalcLeftPar As System.Windows.Forms.Button
+    Friend WithEvents CalcRightPar As System.Windows.Forms.Button
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButtonCalcCOL As System.Windows.Forms.ToolStripButton
+End Class

@@ -5,8 +5,6 @@ Partial Public Class Calculator
 
 #Region ".....variables......"
 
-    Private WithEvents CalcField As System.Windows.Forms.TextBox
-
     'Parser
 
 

@@ -33,6 +33,9 @@ Partial Public Class Calculator
     ''' </summary>
     Private OperationsList As Collection
     Private ConversionVal As String
+    Private Shadows cursor As Integer 'tape position kept between printed pages
+    Private ListSortNameAsc As Boolean = True 'next click on a column sorts ascending
+    Private ListSortValueAsc As Boolean = True
 #End Region
 
 #Region "Public Member Variables"

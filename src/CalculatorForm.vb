@@ -1,47 +1,8 @@
-Partial Public Class CalculatorForm
+Partial Public Class Calculator
     Inherits Form
 
 #Region "Global declarations"
 
-    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents MenuClearOL As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripStatusLabel As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents StatusStrip As System.Windows.Forms.StatusStrip
-    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripButtonSetting As System.Windows.Forms.ToolStripButton
-    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
-    Friend WithEvents PictureBoxWater As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxGray1 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxDeepGreen As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxDeepBlue As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxWhite As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxSalmon As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxViolet As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxPink As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxLightGreen As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBlack As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNYellow As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNGray As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNGreen As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNCopper As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNBW As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNBlue As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNDeepGreen As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNDeepBlue As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNGray1 As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNWater As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNRed As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNOY As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNOrange As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNBlack As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNWhite As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNSalmon As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNViolet As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNPink As System.Windows.Forms.PictureBox
-    Friend WithEvents PictureBoxBTNLightGreen As System.Windows.Forms.PictureBox
-    Friend WithEvents Timer1 As System.Windows.Forms.Timer
-    Friend WithEvents MenuSetting As System.Windows.Forms.ToolStripMenuItem
 #End Region
 
     Public Sub New()
@@ -110,25 +71,5 @@ Partial Public Class CalculatorForm
         MyBase.Dispose(disposing)
     End Sub
 
-    Private WithEvents CalcRes As System.Windows.Forms.Button
-    Private WithEvents CalcPlus As System.Windows.Forms.Button
-    Private WithEvents CalcDec As System.Windows.Forms.Button
-    Private WithEvents CalcSign As System.Windows.Forms.Button
-    Private WithEvents Calc0 As System.Windows.Forms.Button
-    Private WithEvents CalcCan As System.Windows.Forms.Button
-    Private WithEvents CalcSub As System.Windows.Forms.Button
-    Private WithEvents Calc3 As System.Windows.Forms.Button
-    Private WithEvents Calc2 As System.Windows.Forms.Button
-    Private WithEvents Calc1 As System.Windows.Forms.Button
-    Private WithEvents CalcCE As System.Windows.Forms.Button
-    Private WithEvents CalcMul As System.Windows.Forms.Button
-    Private WithEvents Calc6 As System.Windows.Forms.Button
-    Private WithEvents Calc5 As System.Windows.Forms.Button
-    Private WithEvents Calc4 As System.Windows.Forms.Button
-    Private WithEvents CalcBS As System.Windows.Forms.Button
-    Private WithEvents CalcDiv As System.Windows.Forms.Button
-    Private WithEvents Calc9 As System.Windows.Forms.Button
-    Private WithEvents Calc8 As System.Windows.Forms.Button
-    Private WithEvents Calc7 As System.Windows.Forms.Button
 
 End Class

@@ -108,15 +108,15 @@ Partial Public Class Calculator
         Cancel = 4
     End Enum
 
-    Private Enum token_Type As Integer
-        t_Left_Par = 0
-        t_Right_Par = 1
-        t_plus = 2
-        t_minus = 3
-        t_mul = 4
-        t_div = 5
-        t_int = 6
-        t_eof = 7
+    Private Enum Parser As Integer
+        opPAR = 0
+        clPAR = 1
+        PLUS = 2
+        MINUS = 3
+        MULT = 4
+        SLASH = 5
+        NUM = 6
+        LF = 7
     End Enum
 
 End Class

@@ -2,7 +2,7 @@ Imports System.Text
 Imports System.Math
 Imports System.Drawing.Printing
 
-Partial Public Class a
+Partial Public Class Calculator
     Inherits System.Windows.Forms.Form
 
 #Region "Parse String Calc"

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Drawing.Printing
 
 
-Partial Public Class a
+Partial Public Class Calculator
     Inherits System.Windows.Forms.Form
 
 #Region "Routine Events for stored Operand"

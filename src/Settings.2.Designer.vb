@@ -93,10 +93,7 @@ Partial Class Settings
         Me.TabPageFonts.Controls.Add(Me.Label7)
         Me.TabPageFonts.Controls.Add(Me.LabelFont)
         Me.TabPageFonts.Controls.Add(Me.ButtonFont)
-        Me.ErrorProvider1.SetError(Me.TabPageFonts, resources.GetString("TabPageFonts.Error"))
         Me.TabPageFonts.Font = Nothing
-        Me.ErrorProvider1.SetIconAlignment(Me.TabPageFonts, CType(resources.GetObject("TabPageFonts.IconAlignment"), System.Windows.Forms.ErrorIconAlignment))
-        Me.ErrorProvider1.SetIconPadding(Me.TabPageFonts, CType(resources.GetObject("TabPageFonts.IconPadding"), Integer))
         Me.TabPageFonts.Name = "TabPageFonts"
         Me.TabPageFonts.UseVisualStyleBackColor = True
         '
@@ -148,10 +145,7 @@ Partial Class Settings
         Me.TabPageLang.Controls.Add(Me.Label4)
         Me.TabPageLang.Controls.Add(Me.Label5)
         Me.TabPageLang.Controls.Add(Me.ComboBoxLang)
-        Me.ErrorProvider1.SetError(Me.TabPageLang, resources.GetString("TabPageLang.Error"))
         Me.TabPageLang.Font = Nothing
-        Me.ErrorProvider1.SetIconAlignment(Me.TabPageLang, CType(resources.GetObject("TabPageLang.IconAlignment"), System.Windows.Forms.ErrorIconAlignment))
-        Me.ErrorProvider1.SetIconPadding(Me.TabPageLang, CType(resources.GetObject("TabPageLang.IconPadding"), Integer))
         Me.TabPageLang.Name = "TabPageLang"
         Me.TabPageLang.UseVisualStyleBackColor = True
         '
@@ -207,10 +201,7 @@ Partial Class Settings
         Me.TabPageBCKG.Controls.Add(Me.Label3)
         Me.TabPageBCKG.Controls.Add(Me.ButtonWCForw)
         Me.TabPageBCKG.Controls.Add(Me.ButtonWCBack)
-        Me.ErrorProvider1.SetError(Me.TabPageBCKG, resources.GetString("TabPageBCKG.Error"))
         Me.TabPageBCKG.Font = Nothing
-        Me.ErrorProvider1.SetIconAlignment(Me.TabPageBCKG, CType(resources.GetObject("TabPageBCKG.IconAlignment"), System.Windows.Forms.ErrorIconAlignment))
-        Me.ErrorProvider1.SetIconPadding(Me.TabPageBCKG, CType(resources.GetObject("TabPageBCKG.IconPadding"), Integer))
         Me.TabPageBCKG.Name = "TabPageBCKG"
         Me.TabPageBCKG.UseVisualStyleBackColor = True
         '
@@ -304,10 +295,7 @@ Partial Class Settings
         Me.TabPageConv.BackgroundImage = Nothing
         Me.TabPageConv.Controls.Add(Me.ConversionValue)
         Me.TabPageConv.Controls.Add(Me.Label1)
-        Me.ErrorProvider1.SetError(Me.TabPageConv, resources.GetString("TabPageConv.Error"))
         Me.TabPageConv.Font = Nothing
-        Me.ErrorProvider1.SetIconAlignment(Me.TabPageConv, CType(resources.GetObject("TabPageConv.IconAlignment"), System.Windows.Forms.ErrorIconAlignment))
-        Me.ErrorProvider1.SetIconPadding(Me.TabPageConv, CType(resources.GetObject("TabPageConv.IconPadding"), Integer))
         Me.TabPageConv.Name = "TabPageConv"
         Me.TabPageConv.UseVisualStyleBackColor = True
         '

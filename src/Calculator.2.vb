@@ -180,7 +180,7 @@ Partial Public Class Calculator
             OperationsList.Add(MSGResult & CalcField.Text)
             ' After = the displayed result becomes the repeat operand, so another = keeps the same
             ' value.
-            RepOperator = CalcField.Text
+            RepOperator = CalcFieldToDec()
             ToolStripStatusLabel.Text = MSGLastOperand & _
                  RepOperator.ToString() & " || " & MSGRepOperator
         Else

@@ -83,7 +83,7 @@ Partial Public Class Calculator
                 ExprString = ExprString.Remove(1, 1)
             End If
 
-            If Not IsNumeric(s2) And Not s1 = "(" Then
+            If Not IsNumeric(s2) And Not s2 = ")" Then
                 ExprString = ExprString.Remove(Len(ExprString) - 3, 1)
             End If
 
@@ -112,9 +112,10 @@ Partial Public Class Calculator
                             ' must add to it or the scan stops short of the end.
                             strLen += 2
                         End If
-                    Else
+                    ElseIf IsNumeric(ValB) Then
                         ' If the left operand is a closed group, a second "(" is placed just
-                        ' after the nearest "(" to its left.
+                        ' after the nearest "(" to its left. A right operand that is a group
+                        ' is already bracketed.
                         If Mid(ExprString, i - 1, 1) = ")" Then
                             For j = i To 1 Step -1
                                 If Mid(ExprString, j, 1) = "(" Then

@@ -399,7 +399,14 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
 #End Region
 
 #Region "Print Document"
+    Private Sub PrintDocument1_QueryPageSettings(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintDocument1.QueryPageSettings
+        ' Mono's preview draws each page on an upright sheet of PaperSize, so a landscape page needs its sides swapped.
+        If Type.GetType("Mono.Runtime") IsNot Nothing And e.PageSettings.Landscape And PrintDocument1.PrintController.IsPreview Then e.PageSettings.PaperSize = New PaperSize(e.PageSettings.PaperSize.PaperName, e.PageSettings.PaperSize.Height, e.PageSettings.PaperSize.Width)
+    End Sub
+
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        ' Mono's printer draws in points, not in the hundredths of an inch of the layout and the preview.
+        If Type.GetType("Mono.Runtime") IsNot Nothing And Not PrintDocument1.PrintController.IsPreview Then e.Graphics.ScaleTransform(0.72, 0.72)
 
         ' One PrintDocument serves both lists, and the selected tab decides on each page which
         ' list is drawn.
@@ -589,6 +596,8 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         Try
             PrintPreviewDialog1.Document = PrintDocument1
             PrintPreviewDialog1.ShowDialog()
+            ' Mono's preview leaves its own controller on the document: the next print needs the printer's.
+            PrintDocument1.PrintController = New StandardPrintController
         Catch psExcpt As Exception
             MsgBox(MSGPrintFailed & vbCrLf & psExcpt.Message)
         End Try

@@ -435,10 +435,10 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
 
         Dim myTestRectangle As Integer  ' Rectangle = size of paper - margin yo determine the max length of text
         Dim outString As String         'word to be printed
-        ' In landscape the vertical limit comes from the paper width, matching the swapped
-        ' axes in SetWPos and SetHPos.
+        ' In landscape the vertical limit comes from the paper width, as SetWPos takes the
+        ' width from the paper height; the margins are those of the turned page.
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Right
+            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Bottom
         Else
             myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Bottom
         End If
@@ -492,7 +492,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         Dim outString As String         'word to be printed
 
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Right
+            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Bottom
         Else
             myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Bottom
         End If
@@ -557,7 +557,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         Dim posX As Integer
 
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            posX = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Bottom - stringSize.Width
+            posX = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Right - stringSize.Width
         Else
             If Operation = MSGTitleSizeOL Then
                 posX = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Right - stringSize.Width
@@ -570,11 +570,10 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
 
     'Set Vertical Printing Position
     Public Function SetHPos() As String
-        ' In landscape the top offset is taken from Margins.Right, keeping the same swapped
-        ' axes as SetWPos.
+        ' The margins are those of the page as it is turned, in landscape too.
         Dim posY As Integer
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            posY = PrintDocument1.DefaultPageSettings.Margins.Right
+            posY = PrintDocument1.DefaultPageSettings.Margins.Top
         Else
             posY = PrintDocument1.DefaultPageSettings.Margins.Top
         End If
@@ -586,9 +585,6 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
     Private Sub MenuPrintSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuPrintSetup.Click
         PageSetupDialog1.PageSettings = PrintDocument1.DefaultPageSettings
         If PageSetupDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' Margins from the dialog are converted from thousandths of an inch to hundredths
-            ' of a millimetre before being applied to PrintDocument1.
-            PageSetupDialog1.PageSettings.Margins = PrinterUnitConvert.Convert(PageSetupDialog1.PageSettings.Margins, PrinterUnit.ThousandthsOfAnInch, PrinterUnit.HundredthsOfAMillimeter)
             PrintDocument1.DefaultPageSettings = PageSetupDialog1.PageSettings
         End If
     End Sub

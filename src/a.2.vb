@@ -453,7 +453,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         'Print the list
         outString = GetNextWord()             'first word
         'Loops until Cursor reaches end of text
-        Do While outString <> ""
+        Do While outString <> "" Or cursor < TextBoxOPList.Text.Length
             stringSize = e.Graphics.MeasureString(outString, myFont)            'the region will be the length of the string and height of the font
             posX = SetWPos(stringSize, MSGTitleSizeOL)
             ' The separator line is drawn 20 units right of its measured right-aligned
@@ -505,6 +505,9 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         posY += stringSize.Height * 2
 
         For Each itm As ListViewItem In ListView1.Items
+            ' The items printed on the pages before are skipped.
+            If itm.Index < cursor Then Continue For
+            cursor += 1
             ' SubItems(1) is the value that UpdateSTOList adds to every item.
             outString = itm.Text & " = " & itm.SubItems(1).Text
             stringSize = e.Graphics.MeasureString(outString, myFont)   'the region will be the length of the string and height of the font
@@ -520,12 +523,13 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
                 e.HasMorePages = False
             End If
         Next
+        cursor = 0
     End Sub
 
     ''' <summary>
     ''' Returns the next CR-terminated line of TextBoxOPList from cursor and skips the CR LF
     ''' pair. The cursor persists across calls, so a multi-page print resumes where the last
-    ''' page stopped. A blank line also returns "", which the print loop treats as the end.
+    ''' page stopped. A blank line also returns "", as does the end of the text.
     ''' </summary>
     Public Function GetNextWord(Optional ByVal reset As Boolean = False) As String
         Dim strOut As String = ""

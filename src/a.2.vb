@@ -611,9 +611,9 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
     End Sub
     Private Sub MenuPrintAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuPrintAll.Click
         Try
+            ' PrintPage chooses the list from the selected tab: the stored list first, then the tape.
+            TabControl1.SelectedTab = TabStored
             PrintDocument1.Print()
-            ' PrintPage chooses the list from the selected tab, so the switch must come
-            ' between the two Print calls. The first call prints whichever list was showing.
             TabControl1.SelectedTab = TabOP
             PrintDocument1.Print()
         Catch psExcpt As Exception

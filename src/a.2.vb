@@ -400,7 +400,14 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
 #End Region
 
 #Region "Print Document"
+    Private Sub PrintDocument1_QueryPageSettings(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.QueryPageSettingsEventArgs) Handles PrintDocument1.QueryPageSettings
+        ' Mono's preview draws each page on an upright sheet of PaperSize, so a landscape page needs its sides swapped.
+        If Type.GetType("Mono.Runtime") IsNot Nothing And e.PageSettings.Landscape And PrintDocument1.PrintController.IsPreview Then e.PageSettings.PaperSize = New PaperSize(e.PageSettings.PaperSize.PaperName, e.PageSettings.PaperSize.Height, e.PageSettings.PaperSize.Width)
+    End Sub
+
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        ' Mono's printer draws in points, not in the hundredths of an inch of the layout and the preview.
+        If Type.GetType("Mono.Runtime") IsNot Nothing And Not PrintDocument1.PrintController.IsPreview Then e.Graphics.ScaleTransform(0.72, 0.72)
 
         ' One PrintDocument serves both lists, and the selected tab decides on each page which
         ' list is drawn.
@@ -429,10 +436,10 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
 
         Dim myTestRectangle As Integer  ' Rectangle = size of paper - margin yo determine the max length of text
         Dim outString As String         'word to be printed
-        ' In landscape the vertical limit comes from the paper width, matching the swapped
-        ' axes in SetWPos and SetHPos.
+        ' In landscape the vertical limit comes from the paper width, as SetWPos takes the
+        ' width from the paper height; the margins are those of the turned page.
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Right
+            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Bottom
         Else
             myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Bottom
         End If
@@ -447,7 +454,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         'Print the list
         outString = GetNextWord()             'first word
         'Loops until Cursor reaches end of text
-        Do While outString <> ""
+        Do While outString <> "" Or cursor < TextBoxOPList.Text.Length
             stringSize = e.Graphics.MeasureString(outString, myFont)            'the region will be the length of the string and height of the font
             posX = SetWPos(stringSize, MSGTitleSizeOL)
             ' The separator line is drawn 20 units right of its measured right-aligned
@@ -486,7 +493,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         Dim outString As String         'word to be printed
 
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Right
+            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Bottom
         Else
             myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Bottom
         End If
@@ -499,6 +506,9 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         posY += stringSize.Height * 2
 
         For Each itm As ListViewItem In ListView1.Items
+            ' The items printed on the pages before are skipped.
+            If itm.Index < cursor Then Continue For
+            cursor += 1
             ' SubItems(1) is the value that UpdateSTOList adds to every item.
             outString = itm.Text & " = " & itm.SubItems(1).Text
             stringSize = e.Graphics.MeasureString(outString, myFont)   'the region will be the length of the string and height of the font
@@ -514,12 +524,13 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
                 e.HasMorePages = False
             End If
         Next
+        cursor = 0
     End Sub
 
     ''' <summary>
     ''' Returns the next CR-terminated line of TextBoxOPList from cursor and skips the CR LF
     ''' pair. The cursor persists across calls, so a multi-page print resumes where the last
-    ''' page stopped. A blank line also returns "", which the print loop treats as the end.
+    ''' page stopped. A blank line also returns "", as does the end of the text.
     ''' </summary>
     Public Function GetNextWord(Optional ByVal reset As Boolean = False) As String
         Dim strOut As String = ""
@@ -551,7 +562,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         Dim posX As Integer
 
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            posX = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Bottom - stringSize.Width
+            posX = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Right - stringSize.Width
         Else
             If Operation = MSGTitleSizeOL Then
                 posX = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Right - stringSize.Width
@@ -564,11 +575,10 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
 
     'Set Vertical Printing Position
     Public Function SetHPos() As String
-        ' In landscape the top offset is taken from Margins.Right, keeping the same swapped
-        ' axes as SetWPos.
+        ' The margins are those of the page as it is turned, in landscape too.
         Dim posY As Integer
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            posY = PrintDocument1.DefaultPageSettings.Margins.Right
+            posY = PrintDocument1.DefaultPageSettings.Margins.Top
         Else
             posY = PrintDocument1.DefaultPageSettings.Margins.Top
         End If
@@ -580,9 +590,6 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
     Private Sub MenuPrintSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuPrintSetup.Click
         PageSetupDialog1.PageSettings = PrintDocument1.DefaultPageSettings
         If PageSetupDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' Margins from the dialog are converted from thousandths of an inch to hundredths
-            ' of a millimetre before being applied to PrintDocument1.
-            PageSetupDialog1.PageSettings.Margins = PrinterUnitConvert.Convert(PageSetupDialog1.PageSettings.Margins, PrinterUnit.ThousandthsOfAnInch, PrinterUnit.HundredthsOfAMillimeter)
             PrintDocument1.DefaultPageSettings = PageSetupDialog1.PageSettings
         End If
     End Sub
@@ -590,6 +597,8 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         Try
             PrintPreviewDialog1.Document = PrintDocument1
             PrintPreviewDialog1.ShowDialog()
+            ' Mono's preview leaves its own controller on the document: the next print needs the printer's.
+            PrintDocument1.PrintController = New StandardPrintController
         Catch psExcpt As Exception
             MsgBox(MSGPrintFailed & vbCrLf & psExcpt.Message)
         End Try
@@ -603,9 +612,9 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
     End Sub
     Private Sub MenuPrintAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuPrintAll.Click
         Try
+            ' PrintPage chooses the list from the selected tab: the stored list first, then the tape.
+            TabControl1.SelectedTab = TabStored
             PrintDocument1.Print()
-            ' PrintPage chooses the list from the selected tab, so the switch must come
-            ' between the two Print calls. The first call prints whichever list was showing.
             TabControl1.SelectedTab = TabOP
             PrintDocument1.Print()
         Catch psExcpt As Exception

@@ -436,10 +436,10 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
 
         Dim myTestRectangle As Integer  ' Rectangle = size of paper - margin yo determine the max length of text
         Dim outString As String         'word to be printed
-        ' In landscape the vertical limit comes from the paper width, as SetWPos takes the
-        ' width from the paper height; the margins are those of the turned page.
+        ' In landscape the vertical limit comes from the paper width, matching the swapped
+        ' axes in SetWPos and SetHPos.
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Bottom
+            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Right
         Else
             myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Bottom
         End If
@@ -493,7 +493,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         Dim outString As String         'word to be printed
 
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Bottom
+            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Right
         Else
             myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Bottom
         End If
@@ -562,7 +562,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         Dim posX As Integer
 
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            posX = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Right - stringSize.Width
+            posX = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Bottom - stringSize.Width
         Else
             If Operation = MSGTitleSizeOL Then
                 posX = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Right - stringSize.Width
@@ -575,10 +575,11 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
 
     'Set Vertical Printing Position
     Public Function SetHPos() As String
-        ' The margins are those of the page as it is turned, in landscape too.
+        ' In landscape the top offset is taken from Margins.Right, keeping the same swapped
+        ' axes as SetWPos.
         Dim posY As Integer
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            posY = PrintDocument1.DefaultPageSettings.Margins.Top
+            posY = PrintDocument1.DefaultPageSettings.Margins.Right
         Else
             posY = PrintDocument1.DefaultPageSettings.Margins.Top
         End If

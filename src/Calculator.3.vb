@@ -422,7 +422,7 @@ Errentry:
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
                 OutStream = File.CreateText(SaveFileDialog1.FileName)
-                OutStream.Write("CWPRSOLMM")
+                OutStream.Write("CWPRSOLMM " & Chr(13) & Chr(10))
                 OutStream.Write(Me.TextBoxOPList.Text)
                 OutStream.Flush()
             Catch ex As Exception

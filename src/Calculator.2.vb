@@ -298,19 +298,19 @@ Partial Public Class Calculator
     End Sub
 
     Private Sub MenuSTOAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuSTOAdd.Click
-        CalcPlus_Click(sender, e)
+        CalcPlus_Click(CalcPlus, e)
     End Sub
 
     Private Sub MenuSTOSub_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuSTOSub.Click
-        CalcSub_Click(sender, e)
+        CalcSub_Click(CalcSub, e)
     End Sub
 
     Private Sub MenuSTOMul_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuSTOMul.Click
-        CalcMul_Click(sender, e)
+        CalcMul_Click(CalcMul, e)
     End Sub
 
     Private Sub MenuSTODiv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuSTODiv.Click
-        CalcDiv_Click(sender, e)
+        CalcDiv_Click(CalcDiv, e)
     End Sub
 
     Private Sub Calculate(ByVal Operand As String, ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -177,6 +177,15 @@ Public Class StoredTests
     End Sub
 
     <Fact>
+    Public Sub TheStoMenusWithoutASelectionActAsTheKeys()
+        Dim calc = StartCalculator()
+        Type(calc, "5")
+        calc.MenuSTOMul.PerformClick()
+        Type(calc, "3=")
+        Assert.Equal("15", Display(calc))
+    End Sub
+
+    <Fact>
     Public Sub SaveAndLoadTheTape()
         Dim calc = StartCalculator()
         Type(calc, "12+30=")

@@ -10,10 +10,12 @@ Module Ui
     Private ReadOnly SettingsHome As String = MakeSettingsHome()
     Private ReadOnly KeyPress As MethodInfo = GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance)
 
-    ' Saved settings go to a folder of this test run, never to the user's own.
+    ' Saved settings (and Mono's file dialog settings, kept below HOME) go to a folder of this
+    ' test run, never to the user's own.
     Private Function MakeSettingsHome() As String
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "calc-tests-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
+        Environment.SetEnvironmentVariable("HOME", dir)
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", dir)
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", dir)
         Return dir

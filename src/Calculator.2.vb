@@ -536,8 +536,9 @@ Partial Public Class Calculator
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
-        ' The first tick ends the whole application, not only this form.
-        Application.Exit()
+        ' The first tick answers the closing About dialog with OK, so FormClosing ends the whole
+        ' application as the OK button does.
+        FRMAbout.DialogResult = Windows.Forms.DialogResult.OK
 
     End Sub
 

@@ -393,13 +393,14 @@ Errentry:
         If SplashOnExit Then
             CreateTime()
             ' Application.Exit below raises FormClosing again. Exiting keeps the About dialog from
-            ' opening a second time, and the second pass still reads its OK result.
+            ' opening a second time, and the second pass, raised by Application.Exit itself, does not
+            ' call it again.
             If Not Exiting Then
                 Exiting = True
                 FRMAbout.WColorIndex = WindowsColorIndex
                 FRMAbout.ShowDialog(Me)
             End If
-            If FRMAbout.DialogResult = Windows.Forms.DialogResult.OK Then
+            If FRMAbout.DialogResult = Windows.Forms.DialogResult.OK AndAlso e.CloseReason <> CloseReason.ApplicationExitCall Then
                 Application.Exit()
             End If
         End If

@@ -600,6 +600,7 @@ Errentry:
         FRMSettings.BTNColorIndex = BTNColorIndex
         FRMSettings.LabelFont.Font = TextBoxOPList.Font
         FRMSettings.FontDialog1.Font = TextBoxOPList.Font
+        FRMSettings.ComboBoxLang.SelectedIndex = Math.Max(0, Array.IndexOf({"EN", "IT", "FR"}, My.Settings.Language))
         FRMSettings.ShowDialog(Me)
         If FRMSettings.DialogResult = Windows.Forms.DialogResult.OK Then
             ' WindowsColorIndex must be assigned before SetBKGColor is called, because that method

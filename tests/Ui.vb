@@ -10,12 +10,14 @@ Module Ui
     Private ReadOnly SettingsHome As String = MakeSettingsHome()
     Private ReadOnly KeyPress As MethodInfo = GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance)
 
-    ' Saved settings (and Mono's file dialog settings, kept below HOME) go to a folder of this
-    ' test run, never to the user's own.
+    ' Saved settings go to a folder of this test run, never to the user's own. Mono keeps its
+    ' file dialog's last folder below HOME, which test.runsettings points at the tests' own home;
+    ' it starts empty, as a folder of an earlier run may be gone.
     Private Function MakeSettingsHome() As String
+        Dim home = Environment.GetEnvironmentVariable("HOME")
+        If IO.Path.GetFileName(home) = "calc-tests-home" AndAlso IO.Directory.Exists(home) Then IO.Directory.Delete(home, True)
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "calc-tests-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
-        Environment.SetEnvironmentVariable("HOME", dir)
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", dir)
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", dir)
         Return dir

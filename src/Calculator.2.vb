@@ -109,15 +109,15 @@ Partial Public Class Calculator
                             mOp1 = mOp1 / mOp2
                         End If
 
-                    Case "And"
+                    Case "And", "AND"
                         ' CLng rounds to the nearest whole number, halves to even, so the bitwise
                         ' operators see 2 for 2.5.
                         mOp1 = CLng(mOp1) And CLng(mOp2)
 
-                    Case "Or"
+                    Case "Or", "OR"
                         mOp1 = CLng(mOp1) Or CLng(mOp2)
 
-                    Case "Xor"
+                    Case "Xor", "XOR"
                         mOp1 = CLng(mOp1) Xor CLng(mOp2)
 
                     Case "%"
@@ -168,7 +168,7 @@ Partial Public Class Calculator
         mLastInput = Operation.Operators
         mOpPrev = mOpFlag
         ' The operator is the button caption unless a keystroke supplied KeyPr. Captions must
-        ' match the Case labels above.
+        ' match the Case labels above, and so must the operators that Calculate hands on in KeyPr.
         If Not (KeyPressed) Then
             ChosenButton = CType(sender, Button)
             mOpFlag = ChosenButton.Text

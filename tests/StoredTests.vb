@@ -174,6 +174,14 @@ Public Class StoredTests
             run.Item1.PerformClick()
             Assert.Equal(run.Item2, Display(calc))
         Next
+        ' In hex the rows read 10, 20 and 40 hex.
+        calc.MenuViewHex.PerformClick()
+        For Each run In {(calc.CalcAND, "0"), (calc.CalcOR, "70"), (calc.CalcXOR, "70")}
+            calc.CalcCan.PerformClick()
+            SelectRows(calc, "A", "B", "C")
+            run.Item1.PerformClick()
+            Assert.Equal(run.Item2, Display(calc))
+        Next
     End Sub
 
     <Fact>

@@ -115,8 +115,10 @@ Public Class CalcAbout
 
     ''' <summary>
     ''' Process.Start with the label text opens the link through the shell's default handler.
+    ''' Click is not handled: a click on the link also raises LinkClicked, whose handler below
+    ''' opens the page, once.
     ''' </summary>
-    Private Sub LinkLabel1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LinkLabel1.Click
+    Private Sub LinkLabel1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Process.Start(LinkLabel1.Text)
     End Sub
 

@@ -24,10 +24,10 @@ Public Class SettingsTests
         calc.MenuSetting.PerformClick()
     End Sub
 
-    ''' <summary>A script that writes the argument it is started with to a file; returns that file.</summary>
+    ''' <summary>A script that adds the argument it is started with as a line to a file; returns that file.</summary>
     Private Shared Function Recorder(dir As String, name As String) As String
         Dim script = IO.Path.Combine(dir, name), out = script & ".out"
-        IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "printf '%s' ""$1"" > '" & out & "'" & vbLf)
+        IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "printf '%s\n' ""$1"" >> '" & out & "'" & vbLf)
         Process.Start("chmod", "+x '" & script & "'").WaitForExit()
         Return out
     End Function
@@ -160,14 +160,14 @@ Public Class SettingsTests
         Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", IO.Path.Combine(dir, "viewer"))
         Try
             calc.MenuHelpTopics.PerformClick()
-            Assert.Equal(IO.Path.Combine(Application.StartupPath, "Calchelp.chm"), WaitForFile(shown))
+            Assert.Equal(IO.Path.Combine(Application.StartupPath, "Calchelp.chm") & vbLf, WaitForFile(shown))
             IO.File.Delete(shown)
             InSettings(calc, Sub(s)
                                  s.ComboBoxLang.SelectedItem = "Italiano"
                                  s.ButtonSettingsOK.PerformClick()
                              End Sub)
             Restart().MenuHelpTopics.PerformClick()
-            Assert.Equal(IO.Path.Combine(Application.StartupPath, "Calchelpit.chm"), WaitForFile(shown))
+            Assert.Equal(IO.Path.Combine(Application.StartupPath, "Calchelpit.chm") & vbLf, WaitForFile(shown))
         Finally
             Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Nothing)
             IO.Directory.Delete(dir, True)
@@ -177,26 +177,35 @@ Public Class SettingsTests
     <Fact>
     Public Sub AboutShowsTheAssemblyTextsAndHandsTheLinkOn()
         Dim calc = StartCalculator()
-        Dim texts As String() = Nothing, back As Color, linkError As Exception = Nothing
+        Dim texts As String() = Nothing, back As Color
+        ' Mono's shell-execute starts a file named as the link in the current folder before it
+        ' looks for a browser: a script there stands in for the browser and notes each start.
+        Dim dir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "calc-link-" & Guid.NewGuid().ToString("N"), "http:", "www.syvevo.it")).FullName
+        Dim started = Recorder(dir, "Donate.html"), folder = Environment.CurrentDirectory
         Answer(Sub(f)
                    Dim a = CType(f, CalcAbout)
                    texts = {a.lblTitle.Text, a.lblVersion.Text, a.lblCopyright.Text, a.lblDescription.Text, a.LinkLabel1.Text}
                    back = Colour(a.BackgroundImage)
-                   Try
-                       GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(a.LinkLabel1, {EventArgs.Empty})
-                   Catch ex As TargetInvocationException
-                       linkError = ex.InnerException
-                   End Try
+                   ' One click on the link: the left button goes down (&H201) and up (&H202) at 5, 5.
+                   For Each msg In {&H201, &H202}
+                       GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(a.LinkLabel1, {Windows.Forms.Message.Create(a.LinkLabel1.Handle, msg, New IntPtr(If(msg = &H201, 1, 0)), New IntPtr(&H50005))})
+                   Next
                    Press("OK")(f)
                End Sub)
-        calc.MenuAbout.PerformClick()
+        Environment.CurrentDirectory = IO.Path.GetDirectoryName(IO.Path.GetDirectoryName(dir))
+        Try
+            calc.MenuAbout.PerformClick()
+            WaitForFile(started)
+            Threading.Thread.Sleep(500)
+            Assert.Equal(vbLf, IO.File.ReadAllText(started))
+        Finally
+            IO.Directory.Delete(Environment.CurrentDirectory, True)
+            Environment.CurrentDirectory = folder
+        End Try
         Assert.Equal({"Calculator With Paper Roll", "Version 1.0.0.0", "Copyright © 2012-2013 Elroria Syvevo.  All rights reserved.",
                       "Advanced calculator with Paper Roll, Multi-Memory, Multi-Language, Print and Conversion functions, Open and Save dialogs.",
                       "http://www.syvevo.it/Donate.html"}, texts)
         Assert.Equal(Colour(calc.PictureBoxBW.BackgroundImage), back)
-        ' This host has no browser: Mono's shell-execute fails inside Process.Start, called with the link.
-        Assert.IsType(Of ComponentModel.Win32Exception)(linkError)
-        Assert.Matches("Process\.Start[^\n]*\n[^\n]*CalcAbout\.LinkLabel1_Click", linkError.StackTrace)
     End Sub
 
     ''' <summary>

@@ -26,6 +26,11 @@ Public Class PrintingTests
         For Each line In {"Result: 7", "Subresult : 12", "Result: 42"}
             Assert.Contains(line, text)
         Next
+
+        ' Print all, from the tape's tab: the stored list, then the tape, once each.
+        calc.ListView1.Items.Add(New ListViewItem({"STORE1", "5"}))
+        text = Printed(calc, calc.MenuPrintAll)
+        Assert.Matches("^STORED OPERANDS\s+STORE1 = 5\s+OPERATIONS LIST(?![\s\S]*OPERATIONS LIST)", text)
     End Sub
 
     <Fact>
@@ -48,8 +53,8 @@ Public Class PrintingTests
     End Sub
 
     ''' <summary>
-    ''' Clicks the item and returns the text of the PDF the printer made of it. A print that runs
-    ''' past 20 pages is cut there.
+    ''' Clicks the item and returns the text of the PDFs the printer made of it, in order. A print
+    ''' that runs past 20 pages is cut there.
     ''' </summary>
     Function Printed(calc As Calculator, item As ToolStripItem) As String
         Dim started = Date.UtcNow
@@ -62,8 +67,8 @@ Public Class PrintingTests
         item.PerformClick()
         RemoveHandler calc.PrintDocument1.PrintPage, guard
         For i = 1 To 120
-            Dim pdf = New IO.DirectoryInfo(PdfFolder).GetFiles("*.pdf").Where(Function(f) f.LastWriteTimeUtc >= started).OrderBy(Function(f) f.LastWriteTimeUtc).LastOrDefault()
-            If pdf IsNot Nothing AndAlso Run("lpstat", "-o") = "" Then Return Run("pdftotext", "-q """ & pdf.FullName & """ -")
+            Dim pdfs = New IO.DirectoryInfo(PdfFolder).GetFiles("*.pdf").Where(Function(f) f.LastWriteTimeUtc >= started).OrderBy(Function(f) f.LastWriteTimeUtc).ToList()
+            If pdfs.Any() AndAlso Run("lpstat", "-o") = "" Then Return String.Concat(pdfs.Select(Function(pdf) Run("pdftotext", "-q """ & pdf.FullName & """ -")))
             Threading.Thread.Sleep(250)
         Next
         Throw New TimeoutException("no PDF in " & PdfFolder)

@@ -222,15 +222,15 @@ Public Class Settings
 
     Private Sub ButtonBCBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBCBack.Click
         BTNColorIndex -= 1
-        ' BTNColorIndex cycles 0 to 17 here and in ButtonBCForw_Click; stepping back from 0 gives
-        ' 17. Both bounds must move together with the cases in ChangeBtnBkgCol.
-        If BTNColorIndex < 0 Then BTNColorIndex = 17
+        ' BTNColorIndex cycles 0 to 18 here and in ButtonBCForw_Click; stepping back from 0 gives
+        ' 18. Both bounds must move together with the cases in ChangeBtnBkgCol.
+        If BTNColorIndex < 0 Then BTNColorIndex = 18
         ChangeBtnBkgCol()
     End Sub
 
     Private Sub ButtonBCForw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBCForw.Click
         BTNColorIndex += 1
-        If BTNColorIndex > 17 Then BTNColorIndex = 0
+        If BTNColorIndex > 18 Then BTNColorIndex = 0
         ChangeBtnBkgCol()
     End Sub
 

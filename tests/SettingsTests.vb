@@ -273,7 +273,7 @@ Public Class SettingsTests
                              seen.Add(s.WColorIndex)
                              s.ButtonWCBack.PerformClick()
                              seen.Add(s.WColorIndex)
-                             s.BTNColorIndex = 17
+                             s.BTNColorIndex = 18
                              s.ButtonBCForw.PerformClick()
                              seen.Add(s.BTNColorIndex)
                              s.ButtonBCBack.PerformClick()
@@ -281,8 +281,8 @@ Public Class SettingsTests
                              sample = Colour(s.ButtonSample.BackgroundImage)
                              s.ButtonSCRCancel.PerformClick()
                          End Sub)
-        Assert.Equal({0, 18, 0, 17}, seen)
-        Assert.Equal(Colour(calc.PictureBoxBTNWhite.BackgroundImage), sample)
+        Assert.Equal({0, 18, 0, 18}, seen)
+        Assert.Equal(Colour(calc.PictureBoxBTNBlack.BackgroundImage), sample)
     End Sub
 
     <Fact>

@@ -182,7 +182,7 @@ Partial Public Class Calculator
                     CalcLeftPar_Click(sender, e)
                     ClearKeyPressed()
                 Case ")"
-                    KeyPr = "("
+                    KeyPr = ")"
                     KeyPressed = True
                     CalcRightPar_Click(sender, e)
                     ClearKeyPressed()

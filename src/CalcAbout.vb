@@ -63,8 +63,8 @@ Public Class CalcAbout
     End Sub
     
     ''' <summary>
-    ''' Builds a new Calculator only to read its swatch images. A WColorIndex outside 0 to 18 leaves
-    ''' the current background unchanged.
+    ''' Builds a new Calculator only to read its swatch images, then disposes it. A WColorIndex
+    ''' outside 0 to 18 leaves the current background unchanged.
     ''' </summary>
     Public Function ChangeBKGCol()
         Dim calcform As New Calculator
@@ -110,6 +110,7 @@ Public Class CalcAbout
 
 
         End Select
+        calcform.Dispose()
     End Function
 #End Region
 

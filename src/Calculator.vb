@@ -128,6 +128,11 @@ Partial Public Class Calculator
     Private WithEvents FRM As StoreName
     Private WithEvents FRMSettings As Settings
     Private WithEvents FRMAbout As CalcAbout
+    ''' <summary>
+    ''' WithEvents ties this field to any method declared with Handles CalcField; assigning a new
+    ''' TextBox to the field moves those handlers to the new box.
+    ''' </summary>
+    Private WithEvents CalcField As TextBox
     Friend WithEvents CalcMenu As System.Windows.Forms.MenuStrip
     Friend WithEvents MenuFile As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuLoad As System.Windows.Forms.ToolStripMenuItem

@@ -1,4 +1,0 @@
-Partial Class Calculator
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -301,7 +301,7 @@ Partial Public Class Calculator
         CalcPlus_Click(CalcPlus, e)
     End Sub
 
-    Private Sub MenuSTOSub_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuSTOSub.Click
+    Private Sub MenuSTOSub_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuSTOSub.Click
         CalcSub_Click(CalcSub, e)
     End Sub
 

@@ -3,7 +3,7 @@ Imports System.IO
 Partial Public Class Calculator
     Inherits System.Windows.Forms.Form
 
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonSave.Click
+    Private Sub ToolStripButtonSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonSave.Click
         ' Any tab other than "TabOP" saves the stored values instead of the operations list.
         If TabControl1.SelectedTab.Name = "TabOP" Then
             MenuSave_Click(sender, e)
@@ -12,27 +12,27 @@ Partial Public Class Calculator
         End If
     End Sub
 
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonPrint.Click
+    Private Sub ToolStripButtonPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonPrint.Click
         MenuPrint_Click(sender, e)
     End Sub
 
-    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonDec.Click
+    Private Sub ToolStripButtonDec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonDec.Click
         MenuViewDec_Click(sender, e)
     End Sub
 
-    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonHex.Click
+    Private Sub ToolStripButtonHex_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonHex.Click
         MenuViewHex_Click(sender, e)
     End Sub
 
-    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonBin.Click
+    Private Sub ToolStripButtonBin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonBin.Click
         MenuViewBin_Click(sender, e)
     End Sub
 
-    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonOct.Click
+    Private Sub ToolStripButtonOct_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonOct.Click
         MenuViewOct_Click(sender, e)
     End Sub
 
-    Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonConv.Click
+    Private Sub ToolStripButtonConv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonConv.Click
         MenuConv_Click(sender, e)
     End Sub
 

@@ -501,7 +501,7 @@ Partial Public Class Calculator
         FRMAbout.ShowDialog(Me)
         FRMAbout.Dispose()
     End Sub
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonOpen.Click
+    Private Sub ToolStripButtonOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonOpen.Click
         ' Only the "TabOP" tab loads into the operations tape. Any other tab loads stored
         ' operands.
         If TabControl1.SelectedTab.Name = "TabOP" Then

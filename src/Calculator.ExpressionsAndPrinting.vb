@@ -216,7 +216,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         ' The condition tests the character read on the previous pass, so the loop reads one
         ' character past the operand. The increment after the loop steps back onto its first
         ' digit.
-        While IsNumeric(c) Or c = mDecValue
+        While IsNumeric(c) Or c = mDecSeparator
             c = CType(Mid(ExprString, SearchIndex - 1, 1), Char)
             Select Case c
                 Case "0"
@@ -239,7 +239,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
                     sc &= c
                 Case "9"
                     sc &= c
-                Case CType(mDecValue, Char)
+                Case CType(mDecSeparator, Char)
                     sc &= c
                 Case Else
                     'do nothing
@@ -273,7 +273,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         ' the last digit of the right operand.
         c = CType(Mid(ExprString, SearchIndex + 1, 1), Char)
 
-        While IsNumeric(c) Or c = mDecValue
+        While IsNumeric(c) Or c = mDecSeparator
             c = CType(Mid(ExprString, SearchIndex + 1, 1), Char)
             Select Case c
                 Case "0"
@@ -296,7 +296,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
                     s &= c
                 Case "9"
                     s &= c
-                Case CType(mDecValue, Char)
+                Case CType(mDecSeparator, Char)
                     s &= c
                 Case Else
                     'do nothing
@@ -357,7 +357,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         NumOpenPar += 1
 
         ToolStripStatusLabel.Visible = True
-        ToolStripStatusLabel.Text = MSGOpenPar & NumOpenPar.ToString() & " / " + MSGLastOperand & RepOperator.ToString()
+        ToolStripStatusLabel.Text = MSGOpenPar & NumOpenPar.ToString() & " / " + MSGLastOperand & RepOperand.ToString()
 
         CalcField.Text &= "("
         mAllowBackSpace = True
@@ -376,13 +376,13 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         End If
 
         If NumOpenPar = 0 Then
-            If RepOperator = 0 Then
+            If RepOperand = 0 Then
                 ToolStripStatusLabel.Text = MSGToolStripStandard
             Else
-                ToolStripStatusLabel.Text = MSGLastOperand & RepOperator.ToString()
+                ToolStripStatusLabel.Text = MSGLastOperand & RepOperand.ToString()
             End If
         Else
-            ToolStripStatusLabel.Text = MSGOpenPar & NumOpenPar.ToString() & " / " + MSGLastOperand + RepOperator.ToString()
+            ToolStripStatusLabel.Text = MSGOpenPar & NumOpenPar.ToString() & " / " + MSGLastOperand + RepOperand.ToString()
         End If
 
         CalcField.Text &= ")"

@@ -50,7 +50,7 @@ Partial Public Class Calculator
 
     Private Sub CalcRes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalcRes.Click
         Dim Value As String
-        Dim RepOperande As Boolean
+        Dim RepeatedOperator As Boolean
         Dim ChosenButton As Button
 
         ' In expression mode = closes the current bracket instead of calculating.
@@ -64,10 +64,10 @@ Partial Public Class Calculator
         ' A second operator press in a row reuses the last second operand. For example, 5 + 3 + +
         ' gives 8, then 11.
         If mLastInput = Operation.Operators Then
-            RepOperande = True
+            RepeatedOperator = True
         End If
 
-        If mLastInput.Equals(Operation.Operand) Or RepOperande Then
+        If mLastInput.Equals(Operation.Operand) Or RepeatedOperator Then
             mNumOps = mNumOps + 1
         End If
         ' All arithmetic runs on the decimal text, so hex, octal and binary entries are converted
@@ -80,16 +80,16 @@ Partial Public Class Calculator
         Select Case mNumOps
             Case 1
                 mOp1 = Double.Parse(Value)
-                RepOperator = mOp1
+                RepOperand = mOp1
             Case 2
-                If Not RepOperande Then
+                If Not RepeatedOperator Then
                     mOp2 = Double.Parse(Value)
-                    RepOperator = mOp2
+                    RepOperand = mOp2
                 Else
-                    mOp2 = RepOperator
+                    mOp2 = RepOperand
                 End If
                 ToolStripStatusLabel.Text = MSGLastOperand & _
-                            RepOperator.ToString() & " || " & MSGRepOperator
+                            RepOperand.ToString() & " || " & MSGRepOperator
                 Select Case mOpFlag
                     Case "+"
                         mOp1 = mOp1 + mOp2
@@ -180,9 +180,9 @@ Partial Public Class Calculator
             OperationsList.Add(MSGResult & CalcField.Text)
             ' After = the displayed result becomes the repeat operand, so another = keeps the same
             ' value.
-            RepOperator = CalcFieldToDec()
+            RepOperand = CalcFieldToDec()
             ToolStripStatusLabel.Text = MSGLastOperand & _
-                 RepOperator.ToString() & " || " & MSGRepOperator
+                 RepOperand.ToString() & " || " & MSGRepOperator
         Else
             If ExprString = "" Then
                 OperationsList.Add(MSGSubtotal & CalcField.Text)
@@ -442,7 +442,7 @@ Partial Public Class Calculator
         If Not ExprMode Then
             CalcNum_Click(sender, e)
         Else
-            CalcField.Text = CalcField.Text & mDecValue
+            CalcField.Text = CalcField.Text & mDecSeparator
         End If
     End Sub
 
@@ -550,11 +550,11 @@ Partial Public Class Calculator
     Private Sub FormatEditField(ByVal NewChar As String)
         Dim Value As String
         Value = CalcField.Text
-        If NewChar = mDecValue Then
+        If NewChar = mDecSeparator Then
             ' A second decimal separator is ignored. A leading "0" is replaced by a digit but kept
             ' before a separator, giving "0" plus the separator.
-            If InStr(Value, mDecValue) > 0 Then Exit Sub
-            Value = Value & mDecValue
+            If InStr(Value, mDecSeparator) > 0 Then Exit Sub
+            Value = Value & mDecSeparator
         Else
             If Value = "0" Then
                 Value = NewChar
@@ -590,7 +590,7 @@ Partial Public Class Calculator
 
         Dim C As Char
         Dim TempVal As String
-        Dim strDec As String = mDecValue
+        Dim strDec As String = mDecSeparator
 
         'Skip white spaces.
         C = Mid(ExprString, cur_Char + 1, 1)

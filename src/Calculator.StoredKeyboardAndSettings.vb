@@ -116,12 +116,12 @@ Partial Public Class Calculator
                 ' Escape acts like the cancel button.
                 Case Convert.ToChar(Keys.Escape)
                     CalcCan_Click(sender, e)
-                ' '.' and ',' both enter the decimal separator in use (mDecValue), so either
+                ' '.' and ',' both enter the decimal separator in use (mDecSeparator), so either
                 ' key works whatever the locale. This only applies in decimal view. In the
                 ' other views the key is ignored.
                 Case "."
                     If CalcView = 0 Then
-                        If mDecValue = "." Then
+                        If mDecSeparator = "." Then
                             KeyPr = "."
                         Else
                             KeyPr = ","
@@ -133,7 +133,7 @@ Partial Public Class Calculator
                 ' This is the same mapping as for '.', so both keys give the same result.
                 Case ","
                     If CalcView = 0 Then
-                        If mDecValue = "." Then
+                        If mDecSeparator = "." Then
                             KeyPr = "."
                         Else
                             KeyPr = ","

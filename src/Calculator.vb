@@ -9,10 +9,7 @@ Partial Public Class Calculator
     ''' </summary>
     Private mOp1 As Double
     Private mOp2 As Double
-    ''' <summary>
-    ''' Declared as Double, so it holds a number, not an operator symbol.
-    ''' </summary>
-    Private RepOperator As Double 'Variable used for the repeating operators
+    Private RepOperand As Double 'Operand used again by a repeated operator
     Private mNumOps As Integer
     Private mLastInput As Operation
     Private mOpFlag As String  'Last input operator
@@ -22,7 +19,7 @@ Partial Public Class Calculator
     ''' </summary>
     Private mOpPrev As String  'Previous Operation 
     Private mMinus As String 'Manage negative numbers or subtractions
-    Private mDecValue As String 'for manage decimal number entries
+    Private mDecSeparator As String 'decimal separator of the machine's locale
     Private mAllowBackSpace As Boolean ' a true disable the backspace features
     Private KeyPressed As Boolean       'true if a key was pressed
     Private KeyPr As String

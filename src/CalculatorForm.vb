@@ -49,11 +49,11 @@ Partial Public Class Calculator
         CalcRCL.Enabled = False
 
         ' Defines decimal separator for local machine language
-        mDecValue = Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator
+        mDecSeparator = Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator
         ' Only the UI culture was changed above, so this separator still follows the machine's
         ' regional settings. For example, an English interface on an Italian locale still shows
         ' "," on this key.
-        CalcDec.Text = mDecValue
+        CalcDec.Text = mDecSeparator
         mMinus = "-"
     End Sub
 

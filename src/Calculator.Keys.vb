@@ -138,7 +138,7 @@ Partial Public Class Calculator
                     Case "="
                         mOp1 = mOp2
                 End Select
-                If CalcView = 0 Then
+                If CalcView = CalcMode.Dec Then
                     CalcField.Text = mOp1.ToString()
                     If ExprString = "" Then
                         OperationsList.Add(mOp2.ToString())
@@ -150,12 +150,12 @@ Partial Public Class Calculator
                         ExprString = ""
                     End If
 
-                ElseIf CalcView = 1 Then
+                ElseIf CalcView = CalcMode.Hex Then
                     OperationsList.Add(CalcField.Text)
                     ' Hex and Oct need whole values, so any fraction is rounded away in these
                     ' views. The tape keeps the text as entered.
                     CalcField.Text = Hex(Val(mOp1.ToString()))
-                ElseIf CalcView = 3 Then
+                ElseIf CalcView = CalcMode.Oct Then
                     OperationsList.Add(CalcField.Text)
                     CalcField.Text = Oct(Val(mOp1.ToString()))
                 Else
@@ -198,7 +198,7 @@ Partial Public Class Calculator
     Function CalcFieldToDec() As String
         Dim NewVal As String
         Dim DecValue As Long
-        If CalcView = 1 Then
+        If CalcView = CalcMode.Hex Then
             NewVal = "&H" + CalcField.Text
             ' "&H-1F" would not convert, so the sign after the two-character prefix is removed,
             ' the rest converted and the sign put back. For example, "-1F" becomes "-31".
@@ -209,10 +209,10 @@ Partial Public Class Calculator
             Else
                 NewVal = CDbl(NewVal)
             End If
-        ElseIf CalcView = 2 Then
+        ElseIf CalcView = CalcMode.Bin Then
             DecValue = ConvBinToDec()
             NewVal = DecValue.ToString
-        ElseIf CalcView = 3 Then
+        ElseIf CalcView = CalcMode.Oct Then
             NewVal = "&O" + CalcField.Text
             If Mid(NewVal, 3, 1) = mMinus Then
                 NewVal = NewVal.Remove(2, 1)

@@ -100,20 +100,20 @@ Partial Public Class Calculator
         CalcRightPar.Enabled = True
 
         Dim CurrentNumber As String = CalcField.Text
-        ' CalcView still holds the previous view here (0 dec, 1 hex, 2 bin, 3 oct), so the
+        ' CalcView still holds the previous view here, so the
         ' conversion must run before it is reassigned. If decimal is already active, no Case
         ' matches and the text stays as it is.
         Select Case CalcView
-            Case 1
+            Case CalcMode.Hex
                 ' The "&H" prefix makes CDbl read the text as hex. For example, "FF" becomes 255.
                 CalcField.Text = CDbl("&H" & CurrentNumber)
-            Case 2
+            Case CalcMode.Bin
                 CalcField.Text = ConvBinToDec().ToString
-            Case 3
+            Case CalcMode.Oct
                 ' The "&O" prefix reads the text as octal. For example, "17" becomes 15.
                 CalcField.Text = CDbl("&O" & CurrentNumber)
         End Select
-        CalcView = 0
+        CalcView = CalcMode.Dec
         ' A blank entry separates the mode message from the earlier operations in the list.
         OperationsList.Add(" ")
         OperationsList.Add(MSGDecMode)
@@ -182,18 +182,18 @@ Partial Public Class Calculator
 
         Dim CurrentNumber As String = CalcField.Text
         Select Case CalcView
-            Case 0
+            Case CalcMode.Dec
                 CalcField.Text = Hex(Val(CurrentNumber))
-            Case 2
+            Case CalcMode.Bin
                 ' For example, binary "1010" becomes 10, which becomes "A".
                 CalcField.Text = Hex(ConvBinToDec().ToString)
-            Case 3
+            Case CalcMode.Oct
                 ' Octal goes through decimal text first. For example, "17" becomes 15, which
                 ' becomes "F".
                 CalcField.Text = CDbl("&O" & CurrentNumber)
                 CalcField.Text = Hex(Val(CalcField.Text))
         End Select
-        CalcView = 1
+        CalcView = CalcMode.Hex
         OperationsList.Add(" ")
         OperationsList.Add(MSGHexMode)
         ShowOperationsList()
@@ -264,7 +264,7 @@ Partial Public Class Calculator
         CalcField.Text = ConvDecToBin(CLng(CalcFieldDec))
         ' This is set only after the field was converted, because CalcFieldToDec above may read
         ' the old view.
-        CalcView = 2
+        CalcView = CalcMode.Bin
         OperationsList.Add(" ")
         OperationsList.Add(MSGBinMode)
         ShowOperationsList()
@@ -332,18 +332,18 @@ Partial Public Class Calculator
 
         Dim CurrentNumber As String = CalcField.Text
         Select Case CalcView
-            Case 0
+            Case CalcMode.Dec
                 ' For example, "15" becomes "17".
                 CalcField.Text = Oct(Val(CurrentNumber))
-            Case 1
+            Case CalcMode.Hex
                 ' Hex goes through decimal text first. For example, "FF" becomes 255, which
                 ' becomes "377".
                 CalcField.Text = CDbl("&H" & CurrentNumber)
                 CalcField.Text = Oct(Val(CalcField.Text))
-            Case 2
+            Case CalcMode.Bin
                 CalcField.Text = Oct(ConvBinToDec().ToString)
         End Select
-        CalcView = 3
+        CalcView = CalcMode.Oct
         OperationsList.Add(" ")
         OperationsList.Add(MSGOctMode)
         ShowOperationsList()

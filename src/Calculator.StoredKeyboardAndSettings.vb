@@ -80,10 +80,10 @@ Partial Public Class Calculator
 #Region "Keyboard and key pressed events"
     Private Sub CalcField_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CalcField.KeyPress
         Dim ccode As Integer = Microsoft.VisualBasic.Asc(e.KeyChar)
-        ' Digits pass unless the view is binary (CalcView 2), where only '0' and '1' (codes
-        ' 48-49) pass. The hex view (CalcView 1) also takes A-F in either case. Keys that pass
+        ' Digits pass unless the view is binary, where only '0' and '1' (codes
+        ' 48-49) pass. The hex view also takes A-F in either case. Keys that pass
         ' go to the digit path; all other keys fall to the Select below.
-        If (IsNumeric(e.KeyChar) And CalcView <> 2) Or (CalcView = 2 And (ccode >= 48 And ccode <= 49)) Or (CalcView = 1 And ((ccode >= 65 And ccode <= 70) Or (ccode >= 97 And ccode <= 102))) Then
+        If (IsNumeric(e.KeyChar) And CalcView <> CalcMode.Bin) Or (CalcView = CalcMode.Bin And (ccode >= 48 And ccode <= 49)) Or (CalcView = CalcMode.Hex And ((ccode >= 65 And ccode <= 70) Or (ccode >= 97 And ccode <= 102))) Then
             ' KeyPr and KeyPressed hold the key only while the handler called below runs.
             ' ClearKeyPressed empties them right after, so a later mouse click does not see a
             ' stale key.
@@ -120,7 +120,7 @@ Partial Public Class Calculator
                 ' key works whatever the locale. This only applies in decimal view. In the
                 ' other views the key is ignored.
                 Case "."
-                    If CalcView = 0 Then
+                    If CalcView = CalcMode.Dec Then
                         If mDecSeparator = "." Then
                             KeyPr = "."
                         Else
@@ -132,7 +132,7 @@ Partial Public Class Calculator
                     End If
                 ' This is the same mapping as for '.', so both keys give the same result.
                 Case ","
-                    If CalcView = 0 Then
+                    If CalcView = CalcMode.Dec Then
                         If mDecSeparator = "." Then
                             KeyPr = "."
                         Else
@@ -170,7 +170,7 @@ Partial Public Class Calculator
                 Case "%"
                     ' Percent only applies in decimal view. In the other views the key does
                     ' nothing.
-                    If CalcView = 0 Then
+                    If CalcView = CalcMode.Dec Then
                         KeyPr = "%"
                         KeyPressed = True
                         CalcPercent_Click(sender, e)
@@ -250,15 +250,13 @@ Partial Public Class Calculator
                     Next
                 End If
                 ' After the tape is cleared, the handler for the active notation runs again.
-                ' CalcView 0 to 3 stand for decimal, hex, binary and octal. Any other value
-                ' skips this step.
-                If CalcView = 0 Then
+                If CalcView = CalcMode.Dec Then
                     MenuViewDec_Click(sender, e)
-                ElseIf CalcView = 1 Then
+                ElseIf CalcView = CalcMode.Hex Then
                     MenuViewHex_Click(sender, e)
-                ElseIf CalcView = 2 Then
+                ElseIf CalcView = CalcMode.Bin Then
                     MenuViewBin_Click(sender, e)
-                ElseIf CalcView = 3 Then
+                ElseIf CalcView = CalcMode.Oct Then
                     MenuViewOct_Click(sender, e)
                 End If
             End If

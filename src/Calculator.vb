@@ -23,7 +23,7 @@ Partial Public Class Calculator
     Private mAllowBackSpace As Boolean ' a true disable the backspace features
     Private KeyPressed As Boolean       'true if a key was pressed
     Private KeyPr As String
-    Private CalcView As String
+    Private CalcView As CalcMode
     ''' <summary>
     ''' This is a Microsoft.VisualBasic.Collection. Its indexes start at 1, not 0, and its string
     ''' keys are compared without regard to case. Adding a key that is already present throws.

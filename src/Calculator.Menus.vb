@@ -423,7 +423,7 @@ Errentry:
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
                 OutStream = File.CreateText(SaveFileDialog1.FileName)
-                OutStream.Write("CWPRSOLMM " & Chr(13) & Chr(10))
+                OutStream.Write("CWPRSOLMM " & vbCrLf)
                 OutStream.Write(Me.TextBoxOPList.Text)
                 OutStream.Flush()
             Catch ex As Exception
@@ -548,10 +548,10 @@ Errentry:
                 OutStream = File.CreateText(SaveFileDialog1.FileName)
                 ' The marker ends with a lone carriage return. ReadLine treats that as a line end,
                 ' so MenuLoadSO_Click reads the marker back as its own first line.
-                OutStream.Write("CWPRSSOMM" & Chr(13))
+                OutStream.Write("CWPRSSOMM" & vbCr)
                 Dim PrintSO As String
                 For Each subitem As ListViewItem In Me.ListView1.Items
-                    PrintSO = subitem.Text & "=" & subitem.SubItems(1).Text & Chr(13) & Chr(10)
+                    PrintSO = subitem.Text & "=" & subitem.SubItems(1).Text & vbCrLf
                     OutStream.Write(PrintSO)
                     OutStream.Flush()
                 Next

@@ -79,7 +79,7 @@ Partial Public Class Calculator
 #End Region
 #Region "Keyboard and key pressed events"
     Private Sub CalcField_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CalcField.KeyPress
-        Dim ccode As Integer = Microsoft.VisualBasic.Asc(e.KeyChar)
+        Dim ccode As Integer = Asc(e.KeyChar)
         ' Digits pass unless the view is binary, where only '0' and '1' (codes
         ' 48-49) pass. The hex view also takes A-F in either case. Keys that pass
         ' go to the digit path; all other keys fall to the Select below.
@@ -104,11 +104,11 @@ Partial Public Class Calculator
             Select Case e.KeyChar
                 ' Backspace goes through the same handler as the on-screen key, so its rules
                 ' apply here too.
-                Case Microsoft.VisualBasic.Chr(8)
+                Case ControlChars.Back
                     'Backspace 
                     CalcBS_Click(sender, e)
                 ' Enter runs the same path as '='.
-                Case Microsoft.VisualBasic.Chr(13)
+                Case ControlChars.Cr
                     KeyPr = "="
                     KeyPressed = True
                     CalcRes_Click(sender, e)

@@ -31,8 +31,8 @@ Partial Public Class Calculator
 
             i = 1
             While i <= strLen - 1
-                s1 = CType(Mid(ExprString, i, 1), Char)
-                s2 = CType(Mid(ExprString, i + 1, 1), Char)
+                s1 = Mid(ExprString, i, 1)
+                s2 = Mid(ExprString, i + 1, 1)
 
                 Select Case s1
                     Case "*"
@@ -76,8 +76,8 @@ Partial Public Class Calculator
             ' Position 2 is the first character after the opening "(", and Len - 2 is the last
             ' one before the closing ")|". Remove takes 0-based indexes, so Remove(1, 1) and
             ' Remove(Len - 3, 1) hit those same characters.
-            s1 = CType(Mid(ExprString, 2, 1), Char)
-            s2 = CType(Mid(ExprString, Len(ExprString) - 2, 1), Char)
+            s1 = Mid(ExprString, 2, 1)
+            s2 = Mid(ExprString, Len(ExprString) - 2, 1)
 
             If Not IsNumeric(s1) And Not s1 = "-" And Not s1 = "(" Then
                 ExprString = ExprString.Remove(1, 1)
@@ -90,11 +90,11 @@ Partial Public Class Calculator
             i = 1
             While i < strLen
                 If Mid(ExprString, i, 1) = "*" Or Mid(ExprString, i, 1) = "/" Then
-                    ValA = CType(GetValueBeforeOp(i), String)
-                    ValB = CType(GetValueAfterOp(i), String)
+                    ValA = GetValueBeforeOp(i)
+                    ValB = GetValueAfterOp(i)
                     If IsNumeric(ValA) And IsNumeric(ValB) Then
-                        s1 = CType(Mid(ExprString, PLeftIndex - 1, 1), Char)
-                        s2 = CType(Mid(ExprString, PRightIndex + 1, 1), Char)
+                        s1 = Mid(ExprString, PLeftIndex - 1, 1)
+                        s2 = Mid(ExprString, PRightIndex + 1, 1)
                         ' A pair that is already bracketed gets nothing inserted. In "(12*3)|"
                         ' the neighbours at 1 and 6 are "(" and ")".
                         If s1 = "(" And s2 = ")" Then
@@ -138,11 +138,11 @@ SkipP1:                     ExprString = ExprString.Insert(PRightIndex + 1, ")")
             i = 1
             While i < strLen
                 If Mid(ExprString, i, 1) = "+" Or Mid(ExprString, i, 1) = "-" Then
-                    ValA = CType(GetValueBeforeOp(i), String)
-                    ValB = CType(GetValueAfterOp(i), String)
+                    ValA = GetValueBeforeOp(i)
+                    ValB = GetValueAfterOp(i)
                     If IsNumeric(ValA) And IsNumeric(ValB) Then
-                        s1 = CType(Mid(ExprString, PLeftIndex - 1, 1), Char)
-                        s2 = CType(Mid(ExprString, PRightIndex + 1, 1), Char)
+                        s1 = Mid(ExprString, PLeftIndex - 1, 1)
+                        s2 = Mid(ExprString, PRightIndex + 1, 1)
                         If s1 = "(" And s2 = ")" Then
                         Else
                             ExprString = ExprString.Insert(PLeftIndex - 1, "(")
@@ -207,17 +207,16 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         Dim sc As String = ""
         Dim s As String
         Dim c As Char
-        Dim i As Integer
 
         ' For "(12*3)|" with the operator at 4, the loop collects "21", stops on "(" and
         ' leaves PLeftIndex = 2. The reversal below then returns "12".
-        c = CType(Mid(ExprString, SearchIndex - 1, 1), Char)
+        c = Mid(ExprString, SearchIndex - 1, 1)
 
         ' The condition tests the character read on the previous pass, so the loop reads one
         ' character past the operand. The increment after the loop steps back onto its first
         ' digit.
         While IsNumeric(c) Or c = mDecSeparator
-            c = CType(Mid(ExprString, SearchIndex - 1, 1), Char)
+            c = Mid(ExprString, SearchIndex - 1, 1)
             Select Case c
                 Case "0"
                     sc &= c
@@ -271,10 +270,10 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
 
         ' For "(12*3)|" with the operator at 4, this collects "3" and leaves PRightIndex = 5,
         ' the last digit of the right operand.
-        c = CType(Mid(ExprString, SearchIndex + 1, 1), Char)
+        c = Mid(ExprString, SearchIndex + 1, 1)
 
         While IsNumeric(c) Or c = mDecSeparator
-            c = CType(Mid(ExprString, SearchIndex + 1, 1), Char)
+            c = Mid(ExprString, SearchIndex + 1, 1)
             Select Case c
                 Case "0"
                     s &= c
@@ -315,7 +314,6 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
 #Region "Do Line"
     Public Function do_Line()
         Dim retval
-        Dim Stringvalue As Double
 
         cur_Char = 0
 
@@ -326,8 +324,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
 
             If ExprString <> "" Then
                 next_token()
-                Stringvalue = CType(expr(), Double)
-                CalcField.Text = Stringvalue.ToString()
+                CalcField.Text = expr().ToString()
             End If
         Else
             CalcField.Text = "0"

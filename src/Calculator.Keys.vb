@@ -353,10 +353,8 @@ Partial Public Class Calculator
 
     Private Sub CalcSqrt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalcSqrt.Click
         Dim strCalcField As String
-        Dim sngCalcField As Double
         strCalcField = CalcField.Text
-        sngCalcField = Sqrt(Double.Parse(CalcField.Text))
-        CalcField.Text = sngCalcField.ToString
+        CalcField.Text = Sqrt(Double.Parse(CalcField.Text)).ToString
         OperationsList.Add(MSGSQR & strCalcField & MSGSQR1 & CalcField.Text)
         ShowOperationsList()
         CalcField.Focus()

@@ -7,7 +7,6 @@ Partial Public Class Calculator
 
 #Region "Routine Events for stored Operand"
     Private Sub MenuCLRStoredOP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuCLRStoredOP.Click
-        Dim Item As New ListViewItem()
         ListView1.Items.Clear()
         ' With the list empty there is nothing to recall, so RCL is switched off.
         CalcRCL.Enabled = False

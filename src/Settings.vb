@@ -308,9 +308,8 @@ Public Class Settings
     'Enable or Disable the OK button to avoid Wrong Values
     Private Sub ConversionValue_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConversionValue.TextChanged
         ' Empty text is not numeric, so clearing the box also disables OK until a number is typed.
-        Dim ErrMsg As String = Calculator.MSGErrNumeric
         If Not IsNumeric(ConversionValue.Text) Then 'check for numeric value only
-            ErrorProvider1.SetError(ConversionValue, ErrMsg)
+            ErrorProvider1.SetError(ConversionValue, Calculator.MSGErrNumeric)
             ButtonSettingsOK.Enabled = False
             Exit Sub
         Else 'if Okay then set the error message to empty and enable the button

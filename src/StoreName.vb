@@ -31,7 +31,6 @@ Public Class StoreName
     Public Event UpdateSTOList()
 #End Region
     Private Sub ButtonSTNOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSTNOK.Click
-        Dim Fc As New Calculator
         ' Empty text and names already in the list are added as they are.
         STName.Items.Add(STName.Text) 'Now add it to the list
         Me.DialogResult = Windows.Forms.DialogResult.OK

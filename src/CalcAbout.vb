@@ -66,7 +66,7 @@ Public Class CalcAbout
     ''' Builds a new Calculator only to read its swatch images, then disposes it. A WColorIndex
     ''' outside 0 to 18 leaves the current background unchanged.
     ''' </summary>
-    Public Function ChangeBKGCol()
+    Public Sub ChangeBKGCol()
         Dim calcform As New Calculator
         Select Case WColorIndex
             Case 0
@@ -111,7 +111,7 @@ Public Class CalcAbout
 
         End Select
         calcform.Dispose()
-    End Function
+    End Sub
 #End Region
 
     ''' <summary>

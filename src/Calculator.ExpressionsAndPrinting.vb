@@ -12,7 +12,7 @@ Partial Public Class Calculator
     ''' "|" marker added by CalcRightPar_Click. Any exception shows a message and returns
     ''' normally, so do_Line still evaluates whatever ExprString holds at that point.
     ''' </summary>
-    Function parsestring()
+    Sub parsestring()
         Try
             Dim s1 As Char
             Dim s2 As Char
@@ -64,7 +64,7 @@ Partial Public Class Calculator
                 ' "|" marker is not an operator, so a trailing operator is not caught here.
                 If ValAc And ValBc Then
                     ExprString = 0
-                    Exit Function
+                    Exit Sub
                 End If
 
                 ValAc = False
@@ -195,7 +195,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         Catch ex As Exception
             MsgBox("Non Valid Expression")
         End Try
-    End Function
+    End Sub
 #End Region
 
 #Region "Get value before/after operator"
@@ -312,8 +312,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
 #End Region
 
 #Region "Do Line"
-    Public Function do_Line()
-        Dim retval
+    Public Sub do_Line()
 
         cur_Char = 0
 
@@ -334,8 +333,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         mLastInput = Operation.Operand
         NumOpenPar = 0
         ExprMode = False
-        Return retval
-    End Function
+    End Sub
 #End Region
 
 #Region "Parenthesis Open/Close"

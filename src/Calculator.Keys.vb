@@ -584,7 +584,7 @@ Partial Public Class Calculator
     '          Scanner Component
     '-----------------------------------------------
 
-    Public Function next_token()
+    Public Sub next_token()
 
         Dim C As Char
         Dim TempVal As String
@@ -636,7 +636,7 @@ Partial Public Class Calculator
         ' cur_Char is 0-based while Mid is 1-based, hence the + 1 when reading.
         cur_Char = cur_Char + 1
 
-    End Function
+    End Sub
 
     '****************************************
     '  Parser Component

@@ -623,7 +623,7 @@ Errentry:
     ''' Picks the window and status bar images for WindowsColorIndex, from 0 to 18. Any other value
     ''' leaves the current images in place. SetButtonBKG runs in every case.
     ''' </summary>
-    Public Function SetBKGColor(ByVal Windex As Integer, ByVal BIndex As Integer)
+    Public Sub SetBKGColor(ByVal Windex As Integer, ByVal BIndex As Integer)
         Select Case WindowsColorIndex
             Case 0
                 Me.BackgroundImage = PictureBoxGray.BackgroundImage
@@ -684,6 +684,6 @@ Errentry:
                 StatusStrip.BackgroundImage = My.Resources.ButtonBkg
         End Select
         SetButtonBKG()
-    End Function
+    End Sub
 
 End Class

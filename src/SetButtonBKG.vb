@@ -8,7 +8,7 @@ Partial Public Class Calculator
     ''' to 18 map to the swatches in the order listed, so a stored index keeps its colour only while
     ''' this order stays the same.
     ''' </summary>
-    Public Function SetButtonBKG()
+    Public Sub SetButtonBKG()
         'Modifica il colore dei pulsanti
         Dim selectedButton
 
@@ -91,7 +91,7 @@ Partial Public Class Calculator
         CalcCan.BackgroundImage = selectedButton.BackgroundImage
         CalcRes.BackgroundImage = selectedButton.BackgroundImage
 
-    End Function
+    End Sub
 
     Private Enum CalcMode As Integer
         Dec = 0

@@ -60,7 +60,7 @@ Public Class Settings
     End Sub
 
     'changes the background color of the form and its tab pages to the selected color
-    Function ChangeBKGCol()
+    Sub ChangeBKGCol()
         ' The theme images are read from the picture boxes of a new Calculator, separate from any
         ' main window already open.
         Dim BC As New Calculator
@@ -218,7 +218,7 @@ Public Class Settings
                 TabPageFonts.BackgroundImage = BC.PictureBoxBlack.BackgroundImage
 
         End Select
-    End Function
+    End Sub
 
     Private Sub ButtonBCBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBCBack.Click
         BTNColorIndex -= 1
@@ -234,7 +234,7 @@ Public Class Settings
         ChangeBtnBkgCol()
     End Sub
 
-    Function ChangeBtnBkgCol()
+    Sub ChangeBtnBkgCol()
         ' Separate Calculator instance, used only to borrow the button images from its picture
         ' boxes.
         Dim BC As New Calculator
@@ -278,7 +278,7 @@ Public Class Settings
             Case 18
                 ButtonSample.BackgroundImage = BC.PictureBoxBTNBlack.BackgroundImage
         End Select
-    End Function
+    End Sub
 
     'changing language, is too hard to change it on the main window and to change windows language with language selected.
     Private Sub ComboBoxLang_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxLang.SelectedIndexChanged

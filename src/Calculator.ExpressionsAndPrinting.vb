@@ -429,14 +429,14 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
             Exit Sub
         End If
 
-        Dim myTestRectangle As Integer  ' Rectangle = size of paper - margin yo determine the max length of text
-        Dim outString As String         'word to be printed
+        Dim PageEnd As Integer          ' size of paper - margin: where the text of a page must end
+        Dim outString As String         'line to be printed
         ' In landscape the vertical limit comes from the paper width, matching the swapped
         ' axes in SetWPos and SetHPos.
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Right
+            PageEnd = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Right
         Else
-            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Bottom
+            PageEnd = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Bottom
         End If
 
         'First Print Title
@@ -447,7 +447,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         posY += stringSize.Height
 
         'Print the list
-        outString = GetNextWord()             'first word
+        outString = GetNextLine()             'first line
         'Loops until Cursor reaches end of text
         Do While outString <> "" Or cursor < TextBoxOPList.Text.Length
             stringSize = e.Graphics.MeasureString(outString, myFont)            'the region will be the length of the string and height of the font
@@ -459,7 +459,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
             End If
             e.Graphics.DrawString(outString, myFont, Brushes.Black, posX, posY)
             posY += stringSize.Height
-            If (posY >= myTestRectangle) And (outString <> "") Then
+            If (posY >= PageEnd) And (outString <> "") Then
                 'the page is full
                 e.HasMorePages = True
                 posY = SetHPos()
@@ -467,12 +467,12 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
             Else
                 e.HasMorePages = False
             End If
-            outString = GetNextWord()
+            outString = GetNextLine()
         Loop
 
         ' This is reached only when the rest of the list fits, since a full page exits early.
         ' Resetting here lets the next print or preview start from the top.
-        GetNextWord(True)
+        GetNextLine(True)
 
     End Sub
 
@@ -484,13 +484,13 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         Dim myFont As Font = New Drawing.Font(TextBoxOPList.Font.Name, TextBoxOPList.Font.Size)
         Dim stringSize As New SizeF                               'to determine the length and height of the string to be printed
         Dim MyString As String = MSGTitleSO
-        Dim myTestRectangle As Integer  ' Rectangle = size of paper - margin yo determine the max length of text
-        Dim outString As String         'word to be printed
+        Dim PageEnd As Integer          ' size of paper - margin: where the text of a page must end
+        Dim outString As String         'line to be printed
 
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Right
+            PageEnd = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Right
         Else
-            myTestRectangle = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Bottom
+            PageEnd = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Bottom
         End If
 
         posY = SetHPos()
@@ -510,7 +510,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
             posX = SetWPos(stringSize, MSGTitleSizeSO)
             e.Graphics.DrawString(outString, myFont, Brushes.Black, posX, posY)
             posY += stringSize.Height
-            If (posY >= myTestRectangle) Then
+            If (posY >= PageEnd) Then
                 'the page is full
                 e.HasMorePages = True
                 posY = SetHPos()
@@ -527,7 +527,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
     ''' pair. The cursor persists across calls, so a multi-page print resumes where the last
     ''' page stopped. A blank line also returns "", as does the end of the text.
     ''' </summary>
-    Public Function GetNextWord(Optional ByVal reset As Boolean = False) As String
+    Public Function GetNextLine(Optional ByVal reset As Boolean = False) As String
         Dim strOut As String = ""
         If reset = False Then
             If cursor >= TextBoxOPList.Text.Length Then
@@ -550,7 +550,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
     End Function
 
     'set Horizontal Printing Position
-    Public Function SetWPos(ByVal stringSize As SizeF, ByVal Operation As String) As String
+    Public Function SetWPos(ByVal stringSize As SizeF, ByVal ListTitle As String) As Integer
         ' In landscape every line is right-aligned. In portrait only the operations list,
         ' identified by MSGTitleSizeOL, is right-aligned, and the stored list starts at the
         ' left margin.
@@ -559,7 +559,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
         If PrintDocument1.DefaultPageSettings.Landscape Then
             posX = PrintDocument1.DefaultPageSettings.PaperSize.Height - PrintDocument1.DefaultPageSettings.Margins.Bottom - stringSize.Width
         Else
-            If Operation = MSGTitleSizeOL Then
+            If ListTitle = MSGTitleSizeOL Then
                 posX = PrintDocument1.DefaultPageSettings.PaperSize.Width - PrintDocument1.DefaultPageSettings.Margins.Right - stringSize.Width
             Else
                 posX = PrintDocument1.DefaultPageSettings.Margins.Left
@@ -569,7 +569,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
     End Function
 
     'Set Vertical Printing Position
-    Public Function SetHPos() As String
+    Public Function SetHPos() As Integer
         ' In landscape the top offset is taken from Margins.Right, keeping the same swapped
         ' axes as SetWPos.
         Dim posY As Integer

@@ -354,19 +354,19 @@ Partial Public Class Calculator
     ''' then trims the leading zeros. Hex rounds a fractional Double to a whole number first.
     ''' </summary>
     Public Function ConvDecToBin(ByVal Val As Double) As String
-        Dim Tamp As Long
+        Dim HexDigit As Long
         Dim ValHex As String
         Dim ValBin As String
         ValHex = Hex(Val)
         For Index As Long = 1 To Len(ValHex)
             ' Maps each hex digit to 0 to 15: "0" to "9" give 0 to 9, and "A" gives 65 - 48 - 7 =
-            ' 10. The digit then picks the 4-character slice starting at Tamp * 4 + 1 in the table
+            ' 10. The digit then picks the 4-character slice starting at HexDigit * 4 + 1 in the table
             ' below. For "A" that slice starts at 41.
-            Tamp = Asc(Mid(ValHex, Index, 1)) - 48
-            If Tamp > 9 Then
-                Tamp = Tamp - 7
+            HexDigit = Asc(Mid(ValHex, Index, 1)) - 48
+            If HexDigit > 9 Then
+                HexDigit = HexDigit - 7
             End If
-            ValBin = ValBin & Mid("0000000100100011010001010110011110001001101010111100110111101111", Tamp * 4 + 1, 4)
+            ValBin = ValBin & Mid("0000000100100011010001010110011110001001101010111100110111101111", HexDigit * 4 + 1, 4)
         Next
         ' Error handling is switched on only here, so it covers just the trim step and not the
         ' digit loop.
@@ -550,8 +550,8 @@ Errentry:
                 ' so MenuLoadSO_Click reads the marker back as its own first line.
                 OutStream.Write("CWPRSSOMM" & vbCr)
                 Dim PrintSO As String
-                For Each subitem As ListViewItem In Me.ListView1.Items
-                    PrintSO = subitem.Text & "=" & subitem.SubItems(1).Text & vbCrLf
+                For Each item As ListViewItem In Me.ListView1.Items
+                    PrintSO = item.Text & "=" & item.SubItems(1).Text & vbCrLf
                     OutStream.Write(PrintSO)
                     OutStream.Flush()
                 Next

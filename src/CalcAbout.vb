@@ -52,7 +52,7 @@ Public Class CalcAbout
             LBLClosingTime.Visible = False
             If Calculator.Exiting Then
                 LBLClosingTime.Visible = True
-                LBLClosingTime.Text = Calculator.LBLClosingTIme
+                LBLClosingTime.Text = Calculator.LBLClosingTime
 
             End If
 

@@ -622,33 +622,33 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
 #Region "Store Result"
     Private Sub CalcSTO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalcSTO.Click
         'Store result button click
-        FRM.STName.Text = MSGStore & CStr(ListView1.Items.Count + 1)
-        FRM.LabelValue.Text = CalcField.Text
-        FRM.ShowDialog()
+        FRMStoreName.STName.Text = MSGStore & CStr(ListView1.Items.Count + 1)
+        FRMStoreName.LabelValue.Text = CalcField.Text
+        FRMStoreName.ShowDialog()
         CalcField.Focus()
     End Sub
 
     'Update the Stored Operation list after a click on OK button in the second Form
-    Private Sub UpdateSTOList() Handles FRM.UpdateSTOList
-        ' Handles FRM's UpdateSTOList event and stores CalcField's current text under the name
-        ' entered in FRM.
+    Private Sub UpdateSTOList() Handles FRMStoreName.UpdateSTOList
+        ' Handles FRMStoreName's UpdateSTOList event and stores CalcField's current text under
+        ' the name entered in FRMStoreName.
         Dim aListviewitem As New ListViewItem
-        'if the dialiog FRM return ok the result is added to the listview
-        If FRM.DialogResult = Windows.Forms.DialogResult.OK Then
+        'if the dialiog FRMStoreName return ok the result is added to the listview
+        If FRMStoreName.DialogResult = Windows.Forms.DialogResult.OK Then
             'If a name is not givrn the name will be assigned automatically
-            If FRM.STName.Text = "" Then
-                FRM.STName.Text = MSGStore & CStr(ListView1.Items.Count + 1)
+            If FRMStoreName.STName.Text = "" Then
+                FRMStoreName.STName.Text = MSGStore & CStr(ListView1.Items.Count + 1)
             End If
             'controll if the name is an existent one in case overwrite the existent name
             For c = 0 To ListView1.Items.Count - 1
-                If ListView1.Items(c).Text = FRM.STName.Text Then
+                If ListView1.Items(c).Text = FRMStoreName.STName.Text Then
                     Dim displayBox As MsgBoxResult
                     displayBox = MsgBox(MSGSTNameExist, MsgBoxStyle.YesNo Or MsgBoxStyle.Information, MSGSTNameExistTitle)
                     ' Yes removes the old entry and appends the new one at the end of the
                     ' list. No keeps the old entry and discards the new value.
                     If displayBox = MsgBoxResult.Yes Then
                         ListView1.Items.RemoveAt(c)
-                        aListviewitem.Text = FRM.STName.Text
+                        aListviewitem.Text = FRMStoreName.STName.Text
                         aListviewitem.ToolTipText = aListviewitem.Text
                         aListviewitem.SubItems.Add(CalcField.Text)
                         ListView1.Items.Add(aListviewitem)
@@ -660,7 +660,7 @@ SkipP2:                     ExprString = ExprString.Insert(1, "(")
                 End If
             Next
         End If
-        aListviewitem.Text = FRM.STName.Text
+        aListviewitem.Text = FRMStoreName.STName.Text
         aListviewitem.ToolTipText = aListviewitem.Text
         aListviewitem.SubItems.Add(CalcField.Text)
         ListView1.Items.Add(aListviewitem)

@@ -320,7 +320,7 @@ Partial Public Class Calculator
             ' The seconds are worked out once, when the settings load. For example, an
             ' ExitingInterval of 5000 gives "5 seconds". If ExitingInterval changes later, the
             ' text keeps the old number until LoadSettings runs again.
-            LBLClosingTIme = "Questa finestra si chiuderà automaticamente in " & (ExitingInterval / 1000).ToString() & " secondi, oppure premere OK"
+            LBLClosingTime = "Questa finestra si chiuderà automaticamente in " & (ExitingInterval / 1000).ToString() & " secondi, oppure premere OK"
             ToolTip1.SetToolTip(CalcDiv, "Divide")
             ToolTip1.SetToolTip(CalcMul, "Moltiplica")
             ToolTip1.SetToolTip(CalcSub, "Sottrae")
@@ -389,7 +389,7 @@ Partial Public Class Calculator
             MSGLastOperand = "Opérandes actuellement stockées : "
             MSGRepOperator = "Astuce: Répétez l'opérateur +, -, *, /, pour utiliser cette opérande"
             MSGErrNumeric = "Cette valeur doit être numérique!"
-            LBLClosingTIme = "Cette fenêtre se fermera automatiquement dans " & (ExitingInterval / 1000).ToString() & " secondes ou appuyez sur OK"
+            LBLClosingTime = "Cette fenêtre se fermera automatiquement dans " & (ExitingInterval / 1000).ToString() & " secondes ou appuyez sur OK"
             ToolTip1.SetToolTip(CalcDiv, "Diviser")
             ToolTip1.SetToolTip(CalcMul, "Multiplier")
             ToolTip1.SetToolTip(CalcSub, "Soustraire")
@@ -457,7 +457,7 @@ Partial Public Class Calculator
             MSGLastOperand = "Current Stored Operand : "
             MSGRepOperator = "Tip: Repeat an operator +, -, *, /, to use this operand"
             MSGErrNumeric = "This value must be numeric!"
-            LBLClosingTIme = "This form will automatically close in " & (ExitingInterval / 1000).ToString() & " seconds or press OK"
+            LBLClosingTime = "This form will automatically close in " & (ExitingInterval / 1000).ToString() & " seconds or press OK"
             ToolTip1.SetToolTip(CalcDiv, "Divide")
             ToolTip1.SetToolTip(CalcMul, "Multiply")
             ToolTip1.SetToolTip(CalcSub, "Substract")

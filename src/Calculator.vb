@@ -115,14 +115,14 @@ Partial Public Class Calculator
     ''' replace them.
     ''' </summary>
     Public MSGErrNumeric As String
-    Public LBLClosingTIme As String
+    Public LBLClosingTime As String
 #End Region
 
     ''' <summary>
     ''' Handles clauses on these WithEvents fields follow whatever object the field holds. Assigning
     ''' a new form moves the handlers onto it. Setting the field to Nothing detaches them.
     ''' </summary>
-    Private WithEvents FRM As StoreName
+    Private WithEvents FRMStoreName As StoreName
     Private WithEvents FRMSettings As Settings
     Private WithEvents FRMAbout As CalcAbout
     ''' <summary>

@@ -8,7 +8,7 @@ Partial Public Class Calculator
     Public Sub New()
         ' FORMS DEFINITIONS
         OperationsList = New Collection 'First we have to instance the collection
-        FRM = New StoreName
+        FRMStoreName = New StoreName
         ' This must be created before the language block, which writes to
         ' FRMSettings.ComboBoxLang.
         FRMSettings = New Settings

@@ -1,5 +1,4 @@
 Option Explicit On
-Imports System.Media
 ''' <summary>
 ''' About dialog. Set WColorIndex before showing it, and show it with an owner form.
 ''' </summary>

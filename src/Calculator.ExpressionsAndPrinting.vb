@@ -1,5 +1,3 @@
-Imports System.Text
-Imports System.Math
 Imports System.Drawing.Printing
 
 Partial Public Class Calculator

@@ -3,15 +3,6 @@ Imports System.Math
 Partial Public Class Calculator
     Inherits System.Windows.Forms.Form
 
-#Region ".....variables......"
-
-    'Parser
-
-
-    '=========Property for Language Localization==========
-
-#End Region
-
 #Region "...Operation Event..."
 
     Private Sub CalcBS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalcBS.Click

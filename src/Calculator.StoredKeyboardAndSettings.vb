@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Drawing.Printing
-
-
 Partial Public Class Calculator
     Inherits System.Windows.Forms.Form
 

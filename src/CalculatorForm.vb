@@ -1,10 +1,6 @@
 Partial Public Class Calculator
     Inherits Form
 
-#Region "Global declarations"
-
-#End Region
-
     Public Sub New()
         ' FORMS DEFINITIONS
         OperationsList = New Collection 'First we have to instance the collection

@@ -1,5 +1,3 @@
-Imports System.Windows.Forms.ComboBox
-Imports System.Media
 Partial Public Class Calculator
     Inherits System.Windows.Forms.Form
 

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-''' <summary>Jobs 9 to 16: stored values, the tape and stored-values files, clearing the tape.</summary>
+''' <summary>Stored values, the tape and stored-values files, clearing the tape.</summary>
 Public Class StoredTests
     Private ReadOnly Dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "calc-store-" & Guid.NewGuid().ToString("N"))).FullName
 

@@ -115,13 +115,7 @@ Public Class CalcAbout
 
     ''' <summary>
     ''' Process.Start with the label text opens the link through the shell's default handler.
-    ''' Click is not handled: a click on the link also raises LinkClicked, whose handler below
-    ''' opens the page, once.
     ''' </summary>
-    Private Sub LinkLabel1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Process.Start(LinkLabel1.Text)
-    End Sub
-
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Process.Start(LinkLabel1.Text)
     End Sub

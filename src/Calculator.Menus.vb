@@ -100,9 +100,8 @@ Partial Public Class Calculator
         CalcRightPar.Enabled = True
 
         Dim CurrentNumber As String = CalcField.Text
-        ' CalcView still holds the previous view here, so the
-        ' conversion must run before it is reassigned. If decimal is already active, no Case
-        ' matches and the text stays as it is.
+        ' CalcView still holds the previous view here, so the conversion must run before it is
+        ' reassigned. If decimal is already active, no Case matches and the text stays as it is.
         Select Case CalcView
             Case CalcMode.Hex
                 ' The "&H" prefix makes CDbl read the text as hex. For example, "FF" becomes 255.
@@ -360,8 +359,8 @@ Partial Public Class Calculator
         ValHex = Hex(Val)
         For Index As Long = 1 To Len(ValHex)
             ' Maps each hex digit to 0 to 15: "0" to "9" give 0 to 9, and "A" gives 65 - 48 - 7 =
-            ' 10. The digit then picks the 4-character slice starting at HexDigit * 4 + 1 in the table
-            ' below. For "A" that slice starts at 41.
+            ' 10. The digit then picks the 4-character slice starting at HexDigit * 4 + 1 in the
+            ' table below. For "A" that slice starts at 41.
             HexDigit = Asc(Mid(ValHex, Index, 1)) - 48
             If HexDigit > 9 Then
                 HexDigit = HexDigit - 7

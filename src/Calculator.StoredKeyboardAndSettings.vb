@@ -75,9 +75,9 @@ Partial Public Class Calculator
 #Region "Keyboard and key pressed events"
     Private Sub CalcField_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CalcField.KeyPress
         Dim ccode As Integer = Asc(e.KeyChar)
-        ' Digits pass unless the view is binary, where only '0' and '1' (codes
-        ' 48-49) pass. The hex view also takes A-F in either case. Keys that pass
-        ' go to the digit path; all other keys fall to the Select below.
+        ' Digits pass unless the view is binary, where only '0' and '1' (codes 48-49) pass. The
+        ' hex view also takes A-F in either case. Keys that pass go to the digit path; all other
+        ' keys fall to the Select below.
         If (IsNumeric(e.KeyChar) And CalcView <> CalcMode.Bin) Or (CalcView = CalcMode.Bin And (ccode >= 48 And ccode <= 49)) Or (CalcView = CalcMode.Hex And ((ccode >= 65 And ccode <= 70) Or (ccode >= 97 And ccode <= 102))) Then
             ' KeyPr and KeyPressed hold the key only while the handler called below runs.
             ' ClearKeyPressed empties them right after, so a later mouse click does not see a
